@@ -1,0 +1,4 @@
+Partial Public Class UserGuide
+    Inherits System.Windows.Controls.UserControl
+
+End Class
