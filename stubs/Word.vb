@@ -1,0 +1,45 @@
+' Stand-in for Word's object model, not its code: documents and templates are names, a macro is a
+' name in a loaded template, and running it records that it ran.
+
+Namespace Microsoft.Office.Interop.Word
+    Public Class Application
+        ''' <summary>Open documents, the last opened being the active one.</summary>
+        Public ReadOnly Property Documents As New List(Of Document)
+        ''' <summary>Loaded templates, whose macros Run can find.</summary>
+        Public ReadOnly Property Templates As New List(Of Template)
+        ''' <summary>The macros that Run ran, in order.</summary>
+        Public ReadOnly Property MacrosRun As New List(Of String)
+
+        Public ReadOnly Property ActiveDocument As Document
+            Get
+                Return Documents.LastOrDefault()
+            End Get
+        End Property
+
+        Public Function Run(ByVal MacroName As String) As Object
+            If Not Templates.Any(Function(t) t.Macros.Contains(MacroName)) Then
+                Throw New System.Runtime.InteropServices.COMException("Unable to run the specified macro: " & MacroName)
+            End If
+            MacrosRun.Add(MacroName)
+            Return Nothing
+        End Function
+    End Class
+
+    Public Class Document
+        Public ReadOnly Property Name As String
+
+        Public Sub New(ByVal name As String)
+            Me.Name = name
+        End Sub
+    End Class
+
+    Public Class Template
+        Public ReadOnly Property Name As String
+        Public ReadOnly Property Macros As List(Of String)
+
+        Public Sub New(ByVal name As String, ByVal macros As IEnumerable(Of String))
+            Me.Name = name
+            Me.Macros = macros.ToList()
+        End Sub
+    End Class
+End Namespace
