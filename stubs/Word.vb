@@ -1,5 +1,5 @@
-' Stand-in for Word's object model, not its code: documents and templates are names, a macro is a
-' name in a loaded template, and running it records that it ran.
+' Stand-in for Word's object model, not its code: a template holds macro names, and running a
+' macro of a loaded template records that it ran.
 
 Namespace Microsoft.Office.Interop.Word
     Public Class Application
@@ -26,19 +26,12 @@ Namespace Microsoft.Office.Interop.Word
     End Class
 
     Public Class Document
-        Public ReadOnly Property Name As String
-
-        Public Sub New(ByVal name As String)
-            Me.Name = name
-        End Sub
     End Class
 
     Public Class Template
-        Public ReadOnly Property Name As String
         Public ReadOnly Property Macros As List(Of String)
 
-        Public Sub New(ByVal name As String, ByVal macros As IEnumerable(Of String))
-            Me.Name = name
+        Public Sub New(ByVal macros As IEnumerable(Of String))
             Me.Macros = macros.ToList()
         End Sub
     End Class

@@ -8,8 +8,8 @@ Friend Module LoadedAddIn
         Word.Documents.Clear()
         Word.Templates.Clear()
         Word.MacrosRun.Clear()
-        If withDocument Then Word.Documents.Add(New Document("Document1"))
-        If macros.Length > 0 Then Word.Templates.Add(New Template("keyboard", macros))
+        If withDocument Then Word.Documents.Add(New Document())
+        If macros.Length > 0 Then Word.Templates.Add(New Template(macros))
         Return CType(AddIn.CreateRibbon(), Ribbon1)
     End Function
 End Module

@@ -6,9 +6,9 @@
 Module Program
     Sub Main(ByVal args As String())
         Dim word As New Application()
-        If Not args.Contains("--no-document") Then word.Documents.Add(New Document("Document1"))
+        If Not args.Contains("--no-document") Then word.Documents.Add(New Document())
         Dim macros = args.Where(Function(a) a.StartsWith("--macros=")).SelectMany(Function(a) a.Substring(9).Split(","c)).ToList()
-        If macros.Count > 0 Then word.Templates.Add(New Template("keyboard", macros))
+        If macros.Count > 0 Then word.Templates.Add(New Template(macros))
 
         Dim ribbon = New fenrimex.lmuaddin(New ApplicationFactory(), word).CreateRibbon()
         For Each ribbonTab In ribbon.Tabs
@@ -18,7 +18,8 @@ Module Program
             Next
         Next
 
-        Dim buttons = ribbon.Tabs.SelectMany(Function(t) t.Groups).SelectMany(Function(g) g.Items).ToList()
+        Dim groups = ribbon.Tabs.SelectMany(Function(t) t.Groups).ToList()
+        Dim buttons = groups.SelectMany(Function(g) g.Items).ToList()
         For Each name In args.Where(Function(a) Not a.StartsWith("--"))
             Console.WriteLine("Click " & name)
             Try
@@ -27,7 +28,7 @@ Module Program
                 Console.WriteLine("  The add-in failed: " & ex.GetType().Name & ": " & ex.Message)
             End Try
             Console.WriteLine("  Word ran: " & String.Join(", ", word.MacrosRun))
-            Console.WriteLine("  Visible groups: " & String.Join(", ", ribbon.Tabs.SelectMany(Function(t) t.Groups).Where(Function(g) g.Visible).Select(Function(g) g.Label)))
+            Console.WriteLine("  Visible groups: " & String.Join(", ", groups.Where(Function(g) g.Visible).Select(Function(g) g.Label)))
         Next
     End Sub
 End Module
