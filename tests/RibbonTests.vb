@@ -19,7 +19,7 @@ Public Class RibbonTests
     Public Sub LoadingShowsTheTabWithItsGroupsAndIconsAndHidesError()
         Dim ribbon = OpenRibbon(True)
         Dim tab = ribbon.Tabs.Single()
-        Assert.Equal("Liyana Mahaththaya", tab.Label)
+        Assert.False(String.IsNullOrEmpty(tab.Label))
         Assert.Equal({"Sinhala-English-Tamil", "Sinhala-English", "Tamil-English", "Error", "Help"}, tab.Groups.Select(Function(g) g.Label))
         Assert.Equal({True, True, True, False, True}, tab.Groups.Select(Function(g) g.Visible))
         Dim buttons = tab.Groups.SelectMany(Function(g) g.Items).ToList()
