@@ -1,6 +1,6 @@
 Partial Public Class Ribbon1
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As Microsoft.Office.Tools.Ribbon.RibbonControlEventArgs) Handles Button1.Click
-        If Globals.lmuaddin.Application.ActiveDocument IsNot Nothing Then
+        If Globals.lmuaddin.Application.Documents.Count > 0 Then
             Try
                 ' Any failure of Run shows the error group, not only a missing macro. A later
                 ' successful run leaves it visible.
@@ -12,7 +12,7 @@ Partial Public Class Ribbon1
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As Microsoft.Office.Tools.Ribbon.RibbonControlEventArgs) Handles Button2.Click
-        If Globals.lmuaddin.Application.ActiveDocument IsNot Nothing Then
+        If Globals.lmuaddin.Application.Documents.Count > 0 Then
             Try
                 Globals.lmuaddin.Application.Run("LMS")
             Catch ex As Exception
@@ -22,7 +22,7 @@ Partial Public Class Ribbon1
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As Microsoft.Office.Tools.Ribbon.RibbonControlEventArgs) Handles Button3.Click
-        If Globals.lmuaddin.Application.ActiveDocument IsNot Nothing Then
+        If Globals.lmuaddin.Application.Documents.Count > 0 Then
             Try
                 Globals.lmuaddin.Application.Run("LMT")
             Catch ex As Exception

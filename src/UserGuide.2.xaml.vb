@@ -468,7 +468,7 @@ Partial Public Class UserGuide
             img1R.Source = img1RUrl
             img2.Source = img2Url
             img2L.Source = img2LUrl
-            img2R2.Source = img2RUrl
+            img2R.Source = img2RUrl
             img3R.Source = img3RUrl
             ' The visible slots are again img1L, img1R and img2. Every other slot keeps the Hidden
             ' state from the reset.

@@ -1,5 +1,6 @@
 ' Stand-in for Word's object model, not its code: a template holds macro names, and running a
-' macro of a loaded template records that it ran.
+' macro of a loaded template records that it ran. As in Word, reading ActiveDocument with no
+' document open throws.
 
 Namespace Microsoft.Office.Interop.Word
     Public Class Application
@@ -12,7 +13,8 @@ Namespace Microsoft.Office.Interop.Word
 
         Public ReadOnly Property ActiveDocument As Document
             Get
-                Return Documents.LastOrDefault()
+                If Documents.Count = 0 Then Throw New System.Runtime.InteropServices.COMException("This command is not available because no document is open.")
+                Return Documents.Last()
             End Get
         End Property
 
