@@ -1,22 +1,14 @@
 ' Stand-in for Word's object model, not its code: a template holds macro names, and running a
-' macro of a loaded template records that it ran. As in Word, reading ActiveDocument with no
-' document open throws.
+' macro of a loaded template records that it ran.
 
 Namespace Microsoft.Office.Interop.Word
     Public Class Application
-        ''' <summary>Open documents, the last opened being the active one.</summary>
+        ''' <summary>Open documents.</summary>
         Public ReadOnly Property Documents As New List(Of Document)
         ''' <summary>Loaded templates, whose macros Run can find.</summary>
         Public ReadOnly Property Templates As New List(Of Template)
         ''' <summary>The macros that Run ran, in order.</summary>
         Public ReadOnly Property MacrosRun As New List(Of String)
-
-        Public ReadOnly Property ActiveDocument As Document
-            Get
-                If Documents.Count = 0 Then Throw New System.Runtime.InteropServices.COMException("This command is not available because no document is open.")
-                Return Documents.Last()
-            End Get
-        End Property
 
         Public Function Run(ByVal MacroName As String) As Object
             If Not Templates.Any(Function(t) t.Macros.Contains(MacroName)) Then
