@@ -1,4 +1,0 @@
-Partial Public Class UserGuide
-    Inherits System.Windows.Controls.UserControl
-
-End Class
