@@ -1,4 +1,3 @@
-Imports System.Xml.Linq
 Imports System.Windows
 Imports System.Windows.Media.Imaging
 

@@ -25,7 +25,7 @@ Partial Public Class UserGuide
     ''' resets languageselected to "sinhala" and reapplies the view chosen by trouble, even if a
     ''' language button was pressed earlier.
     ''' </summary>
-    Private Sub Window1_Loaded(ByVal sender As System.Object, ByVal e As System.Windows.RoutedEventArgs) Handles Me.Loaded
+    Private Sub UserGuide_Loaded(ByVal sender As System.Object, ByVal e As System.Windows.RoutedEventArgs) Handles Me.Loaded
 
         languageselected = "sinhala"
 
