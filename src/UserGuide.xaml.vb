@@ -74,8 +74,7 @@ Partial Public Class UserGuide
 
         ' img1 gets the same English image in all three views, and a new BitmapImage is built on
         ' every click. Only the key labels change with the language.
-        Dim imgSource16 As New System.Windows.Media.Imaging.BitmapImage(New Uri("Images/eng.png", UriKind.RelativeOrAbsolute))
-        img1.Source = imgSource16
+        img1.Source = New System.Windows.Media.Imaging.BitmapImage(New Uri("Images/eng.png", UriKind.RelativeOrAbsolute))
 
         ' The overlay images are reset to hidden before the view is shown. img1 and img3L are left
         ' as they are here.
@@ -134,8 +133,7 @@ Partial Public Class UserGuide
         Text2.Text = "Punctuation marks and symbols are typed with the usual keys, without any switching. SHIFT key is not used for Sinhala and Tamil."
         Text3.Text = "Press ESC to close the Chocolate for editing the document. Easy typing with Liyana Mahaththaya and great editing with Word!"
 
-        Dim imgSource16 As New System.Windows.Media.Imaging.BitmapImage(New Uri("Images/eng.png", UriKind.RelativeOrAbsolute))
-        img1.Source = imgSource16
+        img1.Source = New System.Windows.Media.Imaging.BitmapImage(New Uri("Images/eng.png", UriKind.RelativeOrAbsolute))
 
         img1L.Visibility = System.Windows.Visibility.Hidden
         img1R.Visibility = System.Windows.Visibility.Hidden
@@ -196,8 +194,7 @@ Partial Public Class UserGuide
         Text2.Text = "Punctuation marks and symbols are typed with the usual keys, without any switching. SHIFT key is not used for Sinhala and Tamil."
         Text3.Text = "Press ESC to close the Chocolate for editing the document. Easy typing with Liyana Mahaththaya and great editing with Word!"
 
-        Dim imgSource16 As New System.Windows.Media.Imaging.BitmapImage(New Uri("Images/eng.png", UriKind.RelativeOrAbsolute))
-        img1.Source = imgSource16
+        img1.Source = New System.Windows.Media.Imaging.BitmapImage(New Uri("Images/eng.png", UriKind.RelativeOrAbsolute))
 
         ' Of the three language handlers, only this one also sets img1 visible. img3L is not
         ' touched by any of them.
